@@ -633,6 +633,7 @@ Public Class Form1
 
                             End If
                         End If
+                        nextwepn(i) = ijid
 
                         jukou1(ijid) = gym & jukou1(ijid)
                         jjkou1(ijid) = gym & jjkou1(ijid)

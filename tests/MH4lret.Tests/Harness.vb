@@ -29,6 +29,19 @@ Module Harness
         Return form
     End Function
 
+    ''' <summary>Leaves checked only the given boxes of the roulette tab.</summary>
+    Sub CheckOnly(form As Form1, ParamArray boxes As CheckBox())
+        For Each box As CheckBox In form.lretmain.Controls.OfType(Of CheckBox)()
+            box.Checked = boxes.Contains(box)
+        Next
+    End Sub
+
+    ''' <summary>Clicks ルーレットスタート and returns the result box's lines.</summary>
+    Function Roll(form As Form1) As String()
+        ClickOn(form.lretbt)
+        Return form.copypebox.Text.Split({vbCrLf}, StringSplitOptions.None)
+    End Function
+
     ''' <summary>A user's click: a check box toggles, then Click is raised.</summary>
     Sub ClickOn(control As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
