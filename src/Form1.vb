@@ -721,8 +721,7 @@ test:
             Next
 
         End If
-        ' The gate and the lists differ. hani3c admits this block but adds no list of its own.
-        ' hanikc, hanidc and hanihc only add lists under hani1c or hani2c.
+        ' hanikc adds lists under hani1c and hani3c, hanidc under every range, hanihc under hani1c.
         If ninm.Checked = True AndAlso (hani1c.Checked = True Or hani2c.Checked = True Or hani3c.Checked = True Or hanigc.Checked = True) Then
 
             Dim questlist1 As ArrayList = New ArrayList()
@@ -829,6 +828,12 @@ test:
             End If
 
             If hani2c.Checked = True Then
+                questlist1.AddRange(questhanihcL2)
+                If hanidc.Checked = True Then
+                    questlist1.AddRange(questhanihcEVL4)
+                End If
+            End If
+            If hani3c.Checked = True Then
 
                 questlist1.AddRange(questhanihcL4)
                 If hanikc.Checked = True Then
