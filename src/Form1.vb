@@ -860,8 +860,8 @@ REROLLQ:
                 prcn = prcn + 1
 
                 ' The first 99 non-blank draws reject any quest in the ten-slot history. Draws 100
-                ' to 149 check only one slot, and from the 150th any draw is accepted, so a pool
-                ' of ten or fewer quests still finishes. Blank draws are not counted, so a pool
+                ' to 149 reject only the previous quest, and from the 150th any draw is accepted, so
+                ' a pool of ten or fewer quests still finishes. Blank draws are not counted, so a pool
                 ' with no non-blank entry loops forever. An empty pool throws on questlist1(0),
                 ' because Next(0) returns 0.
                 If prcn < 100 Then
@@ -873,7 +873,7 @@ REROLLQ:
                 ElseIf prcn < 150 Then
                     'クエスト数が10以内ならば同じクエスト選出許可
                     If anyqest Mod 10 = 0 Then
-                        If nextqest(0) = questlist1(jnr) Then
+                        If nextqest(9) = questlist1(jnr) Then
                             GoTo REROLLQ
                         End If
                     ElseIf nextqest(anyqest Mod 10 - 1) = questlist1(jnr) Then

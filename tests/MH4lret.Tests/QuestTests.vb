@@ -80,13 +80,19 @@ Public Class QuestTests
     End Sub
 
     <Fact>
-    Sub TheLastTenQuestsAreAvoided()
+    Sub TheLastTenQuestsAreAvoidedAndASmallPoolNeverRepeatsAtOnce()
         Using form As Form1 = OpenForm()
             CheckOnly(form, form.ninm, form.hanigc)
             form.editlist.Text = String.Join(vbCrLf, Enumerable.Range(1, 12).Select(Function(k) "依頼" & k & "/獲物" & k))
             Dim titles As String() = RollQuests(form, 40).Select(Function(quest) quest(0)).ToArray()
             For start As Integer = 0 To titles.Length - 11
                 Assert.Equal(11, titles.Skip(start).Take(11).Distinct().Count())
+            Next
+
+            form.editlist.Text = "依頼A/甲" & vbCrLf & "依頼B/乙"
+            titles = RollQuests(form, 30).Select(Function(quest) quest(0)).ToArray()
+            For k As Integer = 1 To titles.Length - 1
+                Assert.NotEqual(titles(k - 1), titles(k))
             Next
         End Using
     End Sub
