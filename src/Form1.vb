@@ -181,13 +181,13 @@ Public Class Form1
         ' Disabling does not clear Checked, and lret reads hanikc, hanidc and hanihc by Checked
         ' alone.
         If hani1c.Checked = False And hani2c.Checked = False And hani3c.Checked = False Then
-            hanikc.Enabled = True
-            hanidc.Enabled = True
-            hanihc.Enabled = True
-        Else
             hanikc.Enabled = False
             hanidc.Enabled = False
             hanihc.Enabled = False
+        Else
+            hanikc.Enabled = True
+            hanidc.Enabled = True
+            hanihc.Enabled = True
         End If
     End Sub
     '全ての縛りチェック時の動き：複数人に同一縛りチェック解除
