@@ -721,7 +721,8 @@ test:
             Next
 
         End If
-        ' hanikc adds lists under hani1c and hani3c, hanidc under every range, hanihc under hani1c.
+        ' hanikc adds lists under hani1c and hani3c, hanidc under hani1c, hani2c and hani3c, and
+        ' hanihc under hani1c.
         If ninm.Checked = True AndAlso (hani1c.Checked = True Or hani2c.Checked = True Or hani3c.Checked = True Or hanigc.Checked = True) Then
 
             Dim questlist1 As ArrayList = New ArrayList()

@@ -1,5 +1,3 @@
-Imports System.Text.RegularExpressions
-
 Public Class RollTests
 
     Private Shared Function Weapons(lines As String()) As String()
