@@ -4,6 +4,15 @@ Public Class SettingsTests
         Return boxes.Select(Function(box) box.Enabled).ToArray()
     End Function
 
+    ''' <summary>Checks the second box, then the first, then the second again: each click clears the other.</summary>
+    Private Shared Sub AssertExclusive(first As CheckBox, second As CheckBox)
+        ClickOn(second)
+        ClickOn(first)
+        Assert.Equal({True, False}, {first.Checked, second.Checked})
+        ClickOn(second)
+        Assert.Equal({False, True}, {first.Checked, second.Checked})
+    End Sub
+
     <Fact>
     Sub ClicksKeepChildBoxesEnabledOnlyUnderTheirParentAndPairsExclusive()
         Using form As Form1 = OpenForm()
@@ -11,19 +20,11 @@ Public Class SettingsTests
             Assert.Equal({False, False}, Enabled(form.kaburi1, form.all1))
             ClickOn(form.buki)
             Assert.Equal({True, True}, Enabled(form.kaburi1, form.all1))
-            ClickOn(form.all1)
-            ClickOn(form.kaburi1)
-            Assert.Equal({True, False}, {form.kaburi1.Checked, form.all1.Checked})
-            ClickOn(form.all1)
-            Assert.Equal({False, True}, {form.kaburi1.Checked, form.all1.Checked})
+            AssertExclusive(form.kaburi1, form.all1)
 
             ClickOn(form.sbr)
             Assert.Equal({True, True}, Enabled(form.dbldm, form.alldm))
-            ClickOn(form.alldm)
-            ClickOn(form.dbldm)
-            Assert.Equal({True, False}, {form.dbldm.Checked, form.alldm.Checked})
-            ClickOn(form.alldm)
-            Assert.Equal({False, True}, {form.dbldm.Checked, form.alldm.Checked})
+            AssertExclusive(form.dbldm, form.alldm)
             ClickOn(form.sbr)
             Assert.Equal({False, False}, Enabled(form.dbldm, form.alldm))
         End Using
