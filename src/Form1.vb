@@ -722,8 +722,8 @@ test:
 
         End If
         ' hanikc adds lists under hani1c and hani3c, hanidc under hani1c, hani2c and hani3c, and
-        ' hanihc under hani1c.
-        If ninm.Checked = True AndAlso (hani1c.Checked = True Or hani2c.Checked = True Or hani3c.Checked = True Or hanigc.Checked = True) Then
+        ' hanihc under hani1c. The guild list counts as a range only when it has a non-blank line.
+        If ninm.Checked = True AndAlso (hani1c.Checked = True Or hani2c.Checked = True Or hani3c.Checked = True Or (hanigc.Checked = True AndAlso tsbr.Replace(editlist.Text, "") <> "")) Then
 
             Dim questlist1 As ArrayList = New ArrayList()
             Dim questhanihc1() As String = {"★4　紫色の毒怪鳥/ゲリョス亜種", "★4　馬力、怪力、テツカブラ！/テツカブラ", _
@@ -862,9 +862,8 @@ REROLLQ:
 
                 ' The first 99 non-blank draws reject any quest in the ten-slot history. Draws 100
                 ' to 149 reject only the previous quest, and from the 150th any draw is accepted, so
-                ' a pool of ten or fewer quests still finishes. Blank draws are not counted, so a pool
-                ' with no non-blank entry loops forever. An empty pool throws on questlist1(0),
-                ' because Next(0) returns 0.
+                ' a pool of ten or fewer quests still finishes. Blank draws are not counted, and the
+                ' check above the quest block keeps a non-blank entry in the pool.
                 If prcn < 100 Then
                     For mojiz As Integer = 0 To 9
                         If nextqest(mojiz) = questlist1(jnr) Then

@@ -76,6 +76,12 @@ Public Class QuestTests
             Dim quests As List(Of String()) = RollQuests(form, 20)
             Assert.All(quests, Sub(quest) Assert.Contains(String.Join("|", quest), {"ギルド　依頼A　|甲", "ギルド　依頼B　|乙　|丙"}))
             Assert.Equal(2, quests.Select(Function(quest) quest(0)).Distinct().Count())
+
+            ' A blank guild list gives no quest, and the roll still ends.
+            form.editlist.Text = " " & vbCrLf & "　"
+            Dim rolling As Task(Of String()) = Task.Run(Function() Roll(form))
+            Assert.True(rolling.Wait(10000))
+            Assert.Equal({""}, rolling.Result)
         End Using
     End Sub
 
