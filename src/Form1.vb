@@ -903,9 +903,9 @@ REROLLQ:
             lrettab.SelectedTab = twitab
             twitwd.Url = uri
         End If
-        If clip.Checked = True Then   'クリップボード出力のチェックがあればクリップボードへコピー
-            ' Clipboard.SetText throws on an empty string. outtxt is empty when no player line and
-            ' no quest were produced.
+        If clip.Checked = True AndAlso outtxt <> "" Then   'クリップボード出力のチェックがあればクリップボードへコピー
+            ' Clipboard.SetText throws on an empty string, so a roll with no player line and no
+            ' quest copies nothing.
             My.Computer.Clipboard.SetText(outtxt)
         End If
 

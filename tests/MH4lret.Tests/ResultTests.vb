@@ -29,7 +29,16 @@ Public Class ResultTests
             CheckOnly(form, form.buki, form.ninm, form.hani1c, form.clip)
             Clipboard.SetText("-")
             Roll(form)
-            Assert.Equal(form.copypebox.Text, Clipboard.GetText())
+            Dim copied As String = form.copypebox.Text
+            Assert.Equal(copied, Clipboard.GetText())
+
+            ' With no name and no quest the result is empty, and nothing is copied.
+            CheckOnly(form, form.buki, form.clip)
+            For Each name As TextBox In {form.mnnf0, form.mnnf1, form.mnnf2, form.mnnf3}
+                name.Text = ""
+            Next
+            Assert.Equal({""}, Roll(form))
+            Assert.Equal(copied, Clipboard.GetText())
         End Using
     End Sub
 
