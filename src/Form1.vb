@@ -38,11 +38,11 @@ Public Class Form1
     ''' These handlers use Click, which fires only on user clicks and after the state has toggled.
     ''' Setting Checked in code below therefore does not re-enter them.
     ''' </summary>
-    Private Sub ninm_CheckedChanged(sender As Object, e As EventArgs) Handles ninm.Click
+    Private Sub ninm_Click(sender As Object, e As EventArgs) Handles ninm.Click
         Call checkfunc3()
     End Sub
 
-    Private Sub sbr_CheckedChanged(sender As Object, e As EventArgs) Handles sbr.Click
+    Private Sub sbr_Click(sender As Object, e As EventArgs) Handles sbr.Click
         Call dmfunc()
     End Sub
 
@@ -50,29 +50,29 @@ Public Class Form1
         Call checkfunc1()
     End Sub
 
-    Private Sub all1_CheckedChanged(sender As Object, e As EventArgs) Handles all1.Click
+    Private Sub all1_Click(sender As Object, e As EventArgs) Handles all1.Click
         Call checkfunc2()
     End Sub
 
-    Private Sub dbldm_CheckedChanged(sender As Object, e As EventArgs) Handles dbldm.Click
+    Private Sub dbldm_Click(sender As Object, e As EventArgs) Handles dbldm.Click
         Call dmdbl()
     End Sub
 
-    Private Sub alldm_CheckedChanged(sender As Object, e As EventArgs) Handles alldm.Click
+    Private Sub alldm_Click(sender As Object, e As EventArgs) Handles alldm.Click
         Call dmall()
     End Sub
 
-    Private Sub hani1c_CheckedChanged(sender As Object, e As EventArgs) Handles hani1c.Click
+    Private Sub hani1c_Click(sender As Object, e As EventArgs) Handles hani1c.Click
         Call checkfunc4()
     End Sub
 
-    Private Sub hani2c_CheckedChanged(sender As Object, e As EventArgs) Handles hani2c.Click
+    Private Sub hani2c_Click(sender As Object, e As EventArgs) Handles hani2c.Click
         Call checkfunc4()
     End Sub
-    Private Sub hani3c_CheckedChanged(sender As Object, e As EventArgs) Handles hani3c.Click
+    Private Sub hani3c_Click(sender As Object, e As EventArgs) Handles hani3c.Click
         Call checkfunc4()
     End Sub
-    Private Sub hanigc_CheckedChanged(sender As Object, e As EventArgs) Handles hanigc.Click
+    Private Sub hanigc_Click(sender As Object, e As EventArgs) Handles hanigc.Click
         Call checkfunc4()
     End Sub
     'チェックボックスの設定をファイルに書き出し
