@@ -490,7 +490,7 @@ Public Class Form1
         ' The seed is TickCount divided by the call counter, so calls within the same tick still
         ' get different seeds. "/" gives a Double that is rounded to Integer: 1000000 / 3 =
         ' 333333.33 gives 333333. seedRnd must not be zero.
-        Dim abcc As New Random(Environment.TickCount / (seedRnd))
+        Dim rng As New Random(Environment.TickCount / (seedRnd))
         Dim nullcheck2 As New System.Text.RegularExpressions.Regex("\s")
         Dim dms() As String = {}
 
@@ -507,7 +507,7 @@ Public Class Form1
             '空白行選ばないよう、選ばれたものが空白であればもう一度乱数を生成
 レチャレA:
             ' Next(n) returns 0 to n-1.
-            dmrnd = Math.Floor(abcc.Next(dms.Length))
+            dmrnd = Math.Floor(rng.Next(dms.Length))
             If nullcheck2.Replace(dms(dmrnd), "") = "" Then
                 GoTo レチャレA
             Else
@@ -530,7 +530,7 @@ Public Class Form1
         Dim tabt2() As String = {"z", "z", "z", "z"}
         Dim tmpt2() As String = {"z", "z", "z", "z"}
         'ルーレット表示内容
-        Dim gym As String = "　武器："
+        Dim wepnttl As String = "　武器："
         Dim qsttl As String = "クエスト："
         Dim spc As String = ""
         Dim endline As String = ""
@@ -551,12 +551,12 @@ Public Class Form1
         Dim ijid As String
         Dim seedRnd As Long = 1
 
-        Dim abc As New Random  '乱数生成・リスト番号決定用
-        Dim tsbr As New System.Text.RegularExpressions.Regex("\s")
+        Dim rng As New Random  '乱数生成・リスト番号決定用
+        Dim nullcheck As New System.Text.RegularExpressions.Regex("\s")
         Dim j As Long
         'プレイヤー名・武器・クエストの、現在の文字列数を格納
         For i As Integer = 0 To 3
-            If tsbr.Replace(tmpt1(i), "") <> "" Then
+            If nullcheck.Replace(tmpt1(i), "") <> "" Then
                 ' Width is measured in Shift_JIS bytes, so "ハンター1" counts 9. Blank names keep 0
                 ' and get padded but stay blank, so later checks still skip them.
                 nams(i) = count(tmpt1(i))
@@ -572,10 +572,10 @@ Public Class Form1
             ' Floor(7/2)+1 = 4 full-width ones, 1 + 8 = 9 bytes. Because the second loop always
             ' runs at least once, every name ends up maxnm + 2 bytes wide.
             j = maxnm - nams(i)
-            For ButuI As Long = 0 To (j Mod 2 - 1)
+            For n As Long = 0 To (j Mod 2 - 1)
                 tmpt1(i) = tmpt1(i) + " "
             Next
-            For ButuI As Double = 0 To Math.Floor(j / 2)
+            For n As Double = 0 To Math.Floor(j / 2)
                 tmpt1(i) = tmpt1(i) + "　"
             Next
         Next
@@ -586,7 +586,7 @@ Public Class Form1
             For i As Integer = 0 To 3
 
 
-                If tsbr.Replace(tmpt1(i), "") <> "" Then
+                If nullcheck.Replace(tmpt1(i), "") <> "" Then
                     If buki.Checked = True Then
                         ' Clearing keeps the list at 14 entries. Without it, AddRange would append
                         ' another copy for each player, and indices would no longer map one-to-one
@@ -613,7 +613,7 @@ Public Class Form1
                         jukou1.AddRange(jukou)
                         jjkou1.AddRange(jjukou)
 ブキチャレンジ1:
-                        ijid = Math.Floor(abc.Next(jukou1.Count))
+                        ijid = Math.Floor(rng.Next(jukou1.Count))
                         ' ijid holds the index as a string. "z" never equals a number, so only a
                         ' stored index blocks a draw.
                         If ijid = nextwepn(i) Then    '前回と同じ選出であれば乱数再生成
@@ -635,8 +635,8 @@ Public Class Form1
                         End If
                         nextwepn(i) = ijid
 
-                        jukou1(ijid) = gym & jukou1(ijid)
-                        jjkou1(ijid) = gym & jjkou1(ijid)
+                        jukou1(ijid) = wepnttl & jukou1(ijid)
+                        jjkou1(ijid) = wepnttl & jjkou1(ijid)
                         ' prwnc counts only players with non-blank names, so the weapon shared by
                         ' everyone comes from the first filled name, not necessarily mnnf0.
                         If all1.Checked = True And prwnc = 0 Then    '武器選択実行時一発目の時。
@@ -657,7 +657,7 @@ Public Class Form1
                     End If
 
                     If sbr.Checked = True Then
-test:
+REROLLDM:
 
                         Do
 
@@ -668,11 +668,11 @@ test:
                                 ' With dbldm, a restriction already given to another player this
                                 ' roll is redrawn. After 200 tries a duplicate is accepted, so a
                                 ' list with fewer distinct lines than players still ends. GoTo
-                                ' test leaves the Do and re-enters it.
+                                ' REROLLDM leaves the Do and re-enters it.
                                 For mojiz As Integer = 0 To 3
                                     If tmpt2(mojiz) = getdm Then
                                         If prqnc < 200 Then
-                                            GoTo test
+                                            GoTo REROLLDM
                                         End If
                                     End If
                                 Next
@@ -723,7 +723,7 @@ test:
         End If
         ' hanikc adds lists under hani1c and hani3c, hanidc under hani1c, hani2c and hani3c, and
         ' hanihc under hani1c. The guild list counts as a range only when it has a non-blank line.
-        If ninm.Checked = True AndAlso (hani1c.Checked = True Or hani2c.Checked = True Or hani3c.Checked = True Or (hanigc.Checked = True AndAlso tsbr.Replace(editlist.Text, "") <> "")) Then
+        If ninm.Checked = True AndAlso (hani1c.Checked = True Or hani2c.Checked = True Or hani3c.Checked = True Or (hanigc.Checked = True AndAlso nullcheck.Replace(editlist.Text, "") <> "")) Then
 
             Dim questlist1 As ArrayList = New ArrayList()
             Dim questhanihc1() As String = {"★4　紫色の毒怪鳥/ゲリョス亜種", "★4　馬力、怪力、テツカブラ！/テツカブラ", _
@@ -784,7 +784,7 @@ test:
             'クエストの内容も格納
             For i As Integer = 0 To tmptab.Length - 1
                 ' Blank lines are not prefixed but stay in the pool. The draw below skips them.
-                If tsbr.Replace(tmptab(i), "") <> "" Then
+                If nullcheck.Replace(tmptab(i), "") <> "" Then
                     tmptab(i) = "ギルド　" & tmptab(i)
                 End If
             Next
@@ -854,8 +854,8 @@ test:
             '選ばれたクエストが前回の選出と異なっていればテキストに入力
             Dim jnr As Long
 REROLLQ:
-            jnr = Convert.ToInt64(Math.Floor(abc.Next(questlist1.Count)))
-            If tsbr.Replace(questlist1(jnr), "") = "" Then
+            jnr = Convert.ToInt64(Math.Floor(rng.Next(questlist1.Count)))
+            If nullcheck.Replace(questlist1(jnr), "") = "" Then
                 GoTo REROLLQ
             Else
                 prcn = prcn + 1
