@@ -108,8 +108,6 @@ Public Class Form1
         Dim eat As String
         eat = reader2.ReadToEnd()
         Dim dlms() As String = {}
-        Dim cki As String
-        Dim snd As String
 
         dlms = Split(eat, "</>")
         mnnf0.Text = dlms(0)
@@ -118,11 +116,9 @@ Public Class Form1
         mnnf3.Text = dlms(3)
         editlist.Text = dlms(6)
         inlist.Text = dlms(7)
-        cki = dlms(4)
         ' Any text other than exactly "True" leaves the box unchecked.
-        clip.Checked = IIf(cki = "True", True, False)
-        snd = dlms(5)
-        send.Checked = IIf(snd = "True", True, False)
+        clip.Checked = (dlms(4) = "True")
+        send.Checked = (dlms(5) = "True")
         reader2.Close()
     End Sub
     'ルーレットキャンセル時の動き：チェック項目の状態を確認
@@ -490,7 +486,7 @@ Public Class Form1
         ' The seed is TickCount divided by the call counter, so calls within the same tick still
         ' get different seeds. "/" gives a Double that is rounded to Integer: 1000000 / 3 =
         ' 333333.33 gives 333333. seedRnd must not be zero.
-        Dim rng As New Random(Environment.TickCount / (seedRnd))
+        Dim rng As New Random(Environment.TickCount / seedRnd)
         Dim nullcheck2 As New System.Text.RegularExpressions.Regex("\s")
         Dim dms() As String = {}
 
@@ -507,7 +503,7 @@ Public Class Form1
             '空白行選ばないよう、選ばれたものが空白であればもう一度乱数を生成
 レチャレA:
             ' Next(n) returns 0 to n-1.
-            dmrnd = Math.Floor(rng.Next(dms.Length))
+            dmrnd = rng.Next(dms.Length)
             If nullcheck2.Replace(dms(dmrnd), "") = "" Then
                 GoTo レチャレA
             Else
@@ -607,13 +603,10 @@ Public Class Form1
 "ガンランス", "スラッシュアックス", "チャージアックス", "操虫棍", "ライトボウガン", _
 "ヘビィボウガン", "弓"}
                         '武器情報をリストに格納
-                        Dim jukou As ArrayList = New ArrayList(buka1)   '武器表示用
-                        Dim jjukou As ArrayList = New ArrayList(buka12)  '武器重複回避用
-
-                        jukou1.AddRange(jukou)
-                        jjkou1.AddRange(jjukou)
+                        jukou1.AddRange(buka1)   '武器表示用
+                        jjkou1.AddRange(buka12)  '武器重複回避用
 ブキチャレンジ1:
-                        ijid = Math.Floor(rng.Next(jukou1.Count))
+                        ijid = rng.Next(jukou1.Count)
                         ' ijid holds the index as a string. "z" never equals a number, so only a
                         ' stored index blocks a draw.
                         If ijid = nextwepn(i) Then    '前回と同じ選出であれば乱数再生成
@@ -776,11 +769,9 @@ REROLLDM:
             "★7　高難度：王者達よ、拝謁の至福/リオレウス、リオレウス亜種、リオレウス希少種"}
 
             Dim tmptab As String() = {}
-            Dim ans As String
-            ans = editlist.Text
 
             ' Lines must be separated by CRLF. A lone LF stays inside one entry.
-            tmptab = Split(ans, vbCrLf)
+            tmptab = Split(editlist.Text, vbCrLf)
             'クエストの内容も格納
             For i As Integer = 0 To tmptab.Length - 1
                 ' Blank lines are not prefixed but stay in the pool. The draw below skips them.
@@ -788,7 +779,6 @@ REROLLDM:
                     tmptab(i) = "ギルド　" & tmptab(i)
                 End If
             Next
-            Dim tmptab2 As ArrayList = New ArrayList(tmptab)
             Dim questhanihcEV() As String = {"イベント　カプ本・マスコット対決！/テツカブラ", _
 "イベント　サンデー・闇に巣食う者/ネルスキュラ", "イベント　JUMP・極小鎧竜大熱戦/グラビモス", _
 "イベント　マガジン・鋼龍飛翔！/クシャルダオラ", "イベント　総べてを屠り、喰らう者/怒り喰らうイビルジョー", _
@@ -846,7 +836,7 @@ REROLLDM:
 
             End If
             If hanigc.Checked = True Then
-                questlist1.AddRange(tmptab2)
+                questlist1.AddRange(tmptab)
             End If
 
 
@@ -854,7 +844,7 @@ REROLLDM:
             '選ばれたクエストが前回の選出と異なっていればテキストに入力
             Dim jnr As Long
 REROLLQ:
-            jnr = Convert.ToInt64(Math.Floor(rng.Next(questlist1.Count)))
+            jnr = rng.Next(questlist1.Count)
             If nullcheck.Replace(questlist1(jnr), "") = "" Then
                 GoTo REROLLQ
             Else
