@@ -487,7 +487,7 @@ Public Class Form1
         ' get different seeds. "/" gives a Double that is rounded to Integer: 1000000 / 3 =
         ' 333333.33 gives 333333. seedRnd must not be zero.
         Dim rng As New Random(Environment.TickCount / seedRnd)
-        Dim nullcheck2 As New System.Text.RegularExpressions.Regex("\s")
+        Dim nullcheck As New System.Text.RegularExpressions.Regex("\s")
         Dim dms() As String = {}
 
         dcns = inlist.Text '縛りリストから取得
@@ -495,7 +495,7 @@ Public Class Form1
 
         ' If the text has any non-whitespace character, then at least one line does, so the retry
         ' below always ends. A blank list returns "" without the "縛り：" prefix.
-        If nullcheck2.Replace(dcns, "") <> "" Then
+        If nullcheck.Replace(dcns, "") <> "" Then
             '区切り文字ごとに配列に格納
             dms = Split(dcns, vbCrLf)
             Dim dmrnd As String
@@ -504,7 +504,7 @@ Public Class Form1
 レチャレA:
             ' Next(n) returns 0 to n-1.
             dmrnd = rng.Next(dms.Length)
-            If nullcheck2.Replace(dms(dmrnd), "") = "" Then
+            If nullcheck.Replace(dms(dmrnd), "") = "" Then
                 GoTo レチャレA
             Else
                 outdm = dmg + dms(dmrnd)
